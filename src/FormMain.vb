@@ -149,6 +149,8 @@ Public Class FormMain
         Next
 
         Text = ModuleInitialize.DialogTitle
+        ModuleLogOut.LogOut(CallModule, ModuleInitialize.DialogTitle)
+        ModuleLogDebugOut.LogDebugOut(CallModule, ModuleInitialize.DialogTitle)
 
         ' Restores the geometry saved by FormMain_ResizeEnd under keys such as "FormMain_Left".
         Me.Left = My.Settings(Me.Name & "_Left")
@@ -468,9 +470,13 @@ Public Class FormMain
             CommandProcessorTimeZero(CallModule, ModuleInitialize.ProgramTitle)
         End If
         'Excelのインストール有無の確認
-        If System.Type.GetTypeFromProgID("Excel.Application") IsNot Nothing Then
-            ModuleInitialize.ExcelInstallFlag = True
-        End If
+        ' Without COM the lookup throws, which is taken as Excel not installed.
+        Try
+            If System.Type.GetTypeFromProgID("Excel.Application") IsNot Nothing Then
+                ModuleInitialize.ExcelInstallFlag = True
+            End If
+        Catch ex As NotImplementedException
+        End Try
         ' Going TopMost and back brings the window to the front without leaving it topmost.
         Me.TopMost = True
         Me.TopMost = False
@@ -552,14 +558,14 @@ Public Class FormMain
 
         ' エクスプローラーで開く
         If CheckBoxExplorer.Checked = True Then
-            System.Diagnostics.Process.Start(SelectPathName)
+            System.Diagnostics.Process.Start("EXPLORER.EXE", """" & SelectPathName & """")
             Return
         End If
         ' ネットフォルダー 又は .lnk はアプリで開ける
         If Microsoft.VisualBasic.Left(HenkanFileName, 7) = "http://" Or _
             Microsoft.VisualBasic.Left(HenkanFileName, 8) = "https://" Or _
             Microsoft.VisualBasic.Right(HenkanFileName, 4) = ".lnk" Then
-            System.Diagnostics.Process.Start(HenkanFileName)
+            System.Diagnostics.Process.Start("EXPLORER.EXE", """" & HenkanFileName & """")
             Return
         End If
         ' パスだけ取出し
@@ -590,7 +596,7 @@ Public Class FormMain
             ' A missing file with an existing folder opens Explorer at that folder instead of
             ' showing a message.
             If Directory.Exists(Tmp_Path) Then
-                System.Diagnostics.Process.Start("EXPLORER.EXE", "/select," & Tmp_Path)
+                System.Diagnostics.Process.Start("EXPLORER.EXE", "/select,""" & Tmp_Path & """")
             Else
                 System.Windows.Forms.MessageBox.Show("指定されたファイルが見つかりません。 " & vbCrLf & vbCrLf & _
                                                      "パス名" & vbCrLf & vbCrLf & "    '" & BackupPathFile & "'" & vbCrLf & vbCrLf & _
@@ -612,7 +618,7 @@ Public Class FormMain
                                                  "に関連付けされたアプリケーションはありません。", _
                                                  ModuleInitialize.DialogTitle, MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
         Else
-            System.Diagnostics.Process.Start(HenkanFileName)
+            System.Diagnostics.Process.Start("EXPLORER.EXE", """" & HenkanFileName & """")
             ' Enter then acts on ButtonClose.
             AcceptButton = ButtonClose
         End If
@@ -672,10 +678,10 @@ Public Class FormMain
         For Each f In CheckFile
             ' DoEvents keeps the form painting and responsive while the folder is enumerated.
             System.Windows.Forms.Application.DoEvents() ' LogDebugNumberOut が遅い為、時間ストップコマンド呼び出し
-            ' The path is the text before the last backslash and the name is the text after it.
+            ' The path is the text before the last separator and the name is the text after it.
             ' For example, "C:\a\b.txt" gives "C:\a" and "b.txt".
-            CachePathNameArray(CacheArrayCount) = Microsoft.VisualBasic.Left(f, InStrRev(f, "\") - 1)
-            CacheFileNameArray(CacheArrayCount) = Microsoft.VisualBasic.Right(f, Len(f) - InStrRev(f, "\"))
+            CachePathNameArray(CacheArrayCount) = Microsoft.VisualBasic.Left(f, InStrRev(f, IO.Path.DirectorySeparatorChar) - 1)
+            CacheFileNameArray(CacheArrayCount) = Microsoft.VisualBasic.Right(f, Len(f) - InStrRev(f, IO.Path.DirectorySeparatorChar))
             ' The date is stored as text through implicit conversion, so it follows the current
             ' culture's date format.
             CacheDateTimeArray(CacheArrayCount) = File.GetLastWriteTime(CachePathNameArray(CacheArrayCount) & "\" & CacheFileNameArray(CacheArrayCount))

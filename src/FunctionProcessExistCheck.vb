@@ -20,6 +20,9 @@ Module FunctionProcessExistCheck
                 If UCase(Process.ProcessName) = UCase(ProcessName) Then
                     ProcessExist = True
                 End If
+            Catch Ex As InvalidOperationException
+                ' Under Mono a process that ends during the scan has no name left to read, where Windows
+                ' took the names with the list, so it is skipped.
             Catch Ex As Exception
                 LogErrorOut(FunctionName, Ex.Message)
                 MsgBox(Ex.Message)

@@ -55,6 +55,9 @@ Module ModuleCommandProcessorTimeZero
 
                     End If
 
+                Catch Ex As InvalidOperationException
+                    ' Under Mono a process that ends during the scan has no name left to read, where Windows
+                    ' took the names with the list, so it is skipped.
                 Catch Ex As Exception
                     MessageBox.Show("プロセス情報の取得に失敗しました。" & vbCrLf & vbCrLf & _
                                 "    ", DialogTitle, MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)

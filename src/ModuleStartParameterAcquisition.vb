@@ -18,9 +18,9 @@ Module ModuleStartParameterAcquisition
             If StartParameterCount = 0 Then
                 ExecutePathFileName = StartParameter
                 ' For C:\Tools\AsFileSearch.exe this gives C:\Tools, AsFileSearch.exe and
-                ' AsFileSearch. The path needs a backslash and the name needs a dot.
-                ExecutePathName = Left(ExecutePathFileName, InStrRev(ExecutePathFileName, "\") - 1)
-                ExecuteFileName = Right(ExecutePathFileName, Len(ExecutePathFileName) - InStrRev(ExecutePathFileName, "\"))
+                ' AsFileSearch. The path needs a separator and the name needs a dot.
+                ExecutePathName = Left(ExecutePathFileName, InStrRev(ExecutePathFileName, IO.Path.DirectorySeparatorChar) - 1)
+                ExecuteFileName = Right(ExecutePathFileName, Len(ExecutePathFileName) - InStrRev(ExecutePathFileName, IO.Path.DirectorySeparatorChar))
                 ExecuteBaseName = Left(ExecuteFileName, InStrRev(ExecuteFileName, ".") - 1)
 
                 ' This is built at index 0 so the help and unknown-option dialogs for later
@@ -47,8 +47,8 @@ Module ModuleStartParameterAcquisition
                     Case "/F", "/FPR", UCase("/FormPositionReset")
                         My.Settings.Item("FormMain_Left") = CInt(300)
                         My.Settings.Item("FormMain_Top") = CInt(300)
-                        My.Settings.Item("FormSettingEasy_Left") = CInt(300)
-                        My.Settings.Item("FormSettingEasy_Top") = CInt(300)
+                        My.Settings.Item("FormSetting_Left") = CInt(300)
+                        My.Settings.Item("FormSetting_Top") = CInt(300)
 
                     ' End stops the process here, so later arguments are never read.
                     Case "/?", "/H", UCase("/Help")

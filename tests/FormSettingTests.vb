@@ -1,0 +1,41 @@
+Public Class FormSettingTests
+
+    <Fact>
+    Public Sub ASettingChangedOnTheScreenIsSavedForFormMainByReturn()
+        Using Screen As New FormSetting()
+            Screen.Show()
+            Dim Settings As Object = Screen.PropertyGridSetting.SelectedObject
+            ComponentModel.TypeDescriptor.GetProperties(Settings)("Nickname1").SetValue(Settings, "Documents")
+            Screen.ButtonReturn.PerformClick()
+            Assert.False(Screen.Visible)
+        End Using
+        Global.AsFileSearch.My.MySettings.Default.Reload()
+        Assert.Equal("Documents", Global.AsFileSearch.My.MySettings.Default("Nickname1"))
+    End Sub
+
+    <Fact>
+    Public Sub ChoosingAnotherFolderSavesSelectIndexAndRestartsOnIt()
+        Dim Home As String = NewHome()
+        Dim Other As String = NewFolder("other")
+        NewFile(Other, "only-in-other.txt")
+        RunAndClose(Home)
+        SetSavedSetting(Home, "FolderPath1", Other)
+        SetSavedSetting(Home, "Nickname1", "Other")
+
+        Dim Program As Process = StartProgram(Home, "/DebugOut0")
+        WaitForWindow(WindowTitle & "  DebugOut=0")
+        ' No window manager: FormMain's client area starts at FormMain_Left, FormMain_Top.
+        Dim RadioButtonX As Integer = CInt(SavedSetting(Home, "FormMain_Left")) + CInt(SavedSetting(Home, "RadioButtonLeft1")) + 6
+        Dim RadioButtonY As Integer = CInt(SavedSetting(Home, "FormMain_Top")) + 12
+        Process.Start("xdotool", "mousemove " & RadioButtonX & " " & RadioButtonY & " click 1").WaitForExit()
+        Assert.True(Program.WaitForExit(30000), "the program did not restart")
+        Assert.Equal("1", SavedSetting(Home, "SelectIndex"))
+
+        Dim Restarted As IntPtr = WaitForWindow(WindowTitle & "  DebugOut=0")
+        FormMain.SendMessage(Restarted, &H112, &HF060, 0)
+        Assert.True(WaitUntil(Function() RunningPrograms().Length = 0), "the restarted program did not end")
+        Assert.Contains(Directory.GetFiles(Path.Combine(Home, "Desktop"), "*DebugOut_0.txt"),
+                        Function(Log) File.ReadAllText(Log).Contains("only-in-other.txt"))
+    End Sub
+
+End Class
