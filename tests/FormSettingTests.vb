@@ -2,15 +2,16 @@ Public Class FormSettingTests
 
     <Fact>
     Public Sub ASettingChangedOnTheScreenIsSavedForFormMainByReturn()
+        Dim Nickname As String = "Documents " & Guid.NewGuid().ToString("N")
         Using Screen As New FormSetting()
             Screen.Show()
             Dim Settings As Object = Screen.PropertyGridSetting.SelectedObject
-            ComponentModel.TypeDescriptor.GetProperties(Settings)("Nickname1").SetValue(Settings, "Documents")
+            ComponentModel.TypeDescriptor.GetProperties(Settings)("Nickname1").SetValue(Settings, Nickname)
             Screen.ButtonReturn.PerformClick()
             Assert.False(Screen.Visible)
         End Using
         Global.AsFileSearch.My.MySettings.Default.Reload()
-        Assert.Equal("Documents", Global.AsFileSearch.My.MySettings.Default("Nickname1"))
+        Assert.Equal(Nickname, Global.AsFileSearch.My.MySettings.Default("Nickname1"))
     End Sub
 
     <Fact>
