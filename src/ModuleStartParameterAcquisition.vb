@@ -28,7 +28,7 @@ Module ModuleStartParameterAcquisition
                 HelpMessage =
                   "指定されたパス以下のファイルを検索します。" & vbNewLine &
                   vbNewLine &
-                  ExecuteFileName & ".exe [ /F ] [ /H ] " & vbNewLine &
+                  ExecuteBaseName & ".exe [ /F ] [ /H ] " & vbNewLine &
                   vbNewLine &
                   "    /F , /Fpr  または  /FormPositionReset" & vbNewLine &
                   vbNewLine &
