@@ -24,13 +24,12 @@ static void query(const char *what, const char *argument, char *line, size_t siz
     posix_spawn_file_actions_init(&actions);
     posix_spawn_file_actions_adddup2(&actions, pipe_ends[1], STDOUT_FILENO);
     posix_spawn_file_actions_addclose(&actions, pipe_ends[0]);
-    if (posix_spawnp(&pid, "xdg-mime", &actions, NULL, argv, environ) == 0) {
-        close(pipe_ends[1]);
+    int spawned = posix_spawnp(&pid, "xdg-mime", &actions, NULL, argv, environ) == 0;
+    close(pipe_ends[1]);
+    if (spawned) {
         while (length < size - 1 && (got = read(pipe_ends[0], line + length, size - 1 - length)) > 0)
             length += (size_t)got;
         waitpid(pid, NULL, 0);
-    } else {
-        close(pipe_ends[1]);
     }
     close(pipe_ends[0]);
     posix_spawn_file_actions_destroy(&actions);

@@ -32,8 +32,7 @@ Public Class FormSettingTests
         Assert.True(Program.WaitForExit(30000), "the program did not restart")
         Assert.Equal("1", SavedSetting(Home, "SelectIndex"))
 
-        Dim Restarted As IntPtr = WaitForWindow(WindowTitle & "  DebugOut=0")
-        FormMain.SendMessage(Restarted, &H112, &HF060, 0)
+        CloseWindow(WaitForWindow(WindowTitle & "  DebugOut=0"))
         Assert.True(WaitUntil(Function() RunningPrograms().Length = 0), "the restarted program did not end")
         Assert.Contains(Directory.GetFiles(Path.Combine(Home, "Desktop"), "*DebugOut_0.txt"),
                         Function(Log) File.ReadAllText(Log).Contains("only-in-other.txt"))

@@ -83,8 +83,12 @@ Module ProgramRun
     End Function
 
     ''' <summary>Closes the window as its close box does, so the program saves its settings.</summary>
+    Public Sub CloseWindow(ByVal Window As IntPtr)
+        FormMain.SendMessage(Window, WM_SYSCOMMAND, SC_CLOSE, 0)
+    End Sub
+
     Public Sub CloseProgram(ByVal Program As Process, ByVal Title As String)
-        FormMain.SendMessage(WaitForWindow(Title), WM_SYSCOMMAND, SC_CLOSE, 0)
+        CloseWindow(WaitForWindow(Title))
         Assert.True(Program.WaitForExit(30000), "the program did not end")
     End Sub
 
