@@ -88,6 +88,11 @@ Public Class FormMain
     ''' this False again.
     ''' </summary>
     Dim DataCacheCompleteFlag As Boolean = False
+    ''' <summary>
+    ''' True while CacheDataSakusei's DoEvents runs. A keystroke that comes in then leaves the build
+    ''' alone, and the search that started the build runs on the text as it is after it.
+    ''' </summary>
+    Dim DataCacheBuildingFlag As Boolean = False
     Dim SelectPathName As String = ""
     Dim SelectFileName As String = ""
     Dim KensakuMojiHozon As String = ""
@@ -95,6 +100,10 @@ Public Class FormMain
     Dim FormMainReadyFlag As Boolean = False
     Dim ListViewItemSorter As ListViewItemComparer
     Dim ListViewSortClickFlag As Boolean = False
+    ''' <summary>
+    ''' The regular face of ListView1's bold designer font, made once and shared by every row.
+    ''' </summary>
+    Dim ListViewRowFont As Font
     '---------------------------------------------------------------------------------
     ' Windows の OS 関連付け アプリケーション を起動する Win32API
     '
@@ -122,6 +131,7 @@ Public Class FormMain
         InitializeComponent()
 
         ' InitializeComponent() 呼び出しの後で初期化を追加します。
+        ListViewRowFont = New Font(ListView1.Font, FontStyle.Regular)
 
     End Sub
 
@@ -292,6 +302,18 @@ Public Class FormMain
         SelectIndex = My.Settings("SelectIndex")
         SelectArray = Val(SelectIndex)
 
+        ' The boxes take the saved states before the flags are read below. Each handler flips its
+        ' flag, so box and flag then start in agreement.
+        CheckBoxPreCache.Checked = My.Settings("PreCache" & SelectIndex)
+        CheckBoxTargetDirectory.Checked = My.Settings("SubFolder" & SelectIndex)
+        CheckBoxSearchTarget.Checked = My.Settings("FileNameSearch" & SelectIndex)
+        CheckBoxFullhalf.Checked = My.Settings("FullHalfSameView" & SelectIndex)
+        CheckBoxUpperLower.Checked = My.Settings("UpperLowerSameView" & SelectIndex)
+        CheckBoxIgnoreHyphen.Checked = My.Settings("IgnoreHyphen" & SelectIndex)
+        CheckBoxIgnoreSpace.Checked = My.Settings("IgnoreSpaces" & SelectIndex)
+        CheckBoxAutoColumnWidth.Checked = My.Settings("AutoColumnWidth" & SelectIndex)
+        CheckBoxFormMainTopMost.Checked = My.Settings("FormMainTopMost" & SelectIndex)
+
         FolderPath = FuncEnvironmentVariableChange(CallModule & " 2/3", My.Settings("FolderPath" & SelectIndex), "")
         Nickname = My.Settings("Nickname" & SelectIndex)
         SubFolder = My.Settings("SubFolder" & SelectIndex)
@@ -313,18 +335,20 @@ Public Class FormMain
             Case Is < "0"
                 DialogMessage = "My.Settings('SelectIndex') の値 '" & My.Settings("SelectIndex") & "' が不正です。" & vbCrLf & vbCrLf & _
                                 "    '0' を設定して継続します。"
-                DialogAnswer = MsgBox(DialogMessage, MsgBoxStyle.Critical + MsgBoxStyle.OkCancel + MsgBoxStyle.Question, DialogTitle)
+                DialogAnswer = MsgBox(DialogMessage, MsgBoxStyle.Critical + MsgBoxStyle.OkCancel, DialogTitle)
                 If DialogAnswer <> MsgBoxResult.Ok Then
                     ButtonClose.PerformClick()
+                    Return
                 End If
                 My.Settings("SelectIndex") = "0"
                 Application.Restart()
             Case Is > "9"
                 DialogMessage = "My.Settings('SelectIndex') の値 '" & My.Settings("SelectIndex") & "' が不正です。" & vbCrLf & vbCrLf & _
                                 "    '0' を設定して継続します。"
-                DialogAnswer = MsgBox(DialogMessage, MsgBoxStyle.Critical + MsgBoxStyle.OkCancel + MsgBoxStyle.Question, DialogTitle)
+                DialogAnswer = MsgBox(DialogMessage, MsgBoxStyle.Critical + MsgBoxStyle.OkCancel, DialogTitle)
                 If DialogAnswer <> MsgBoxResult.Ok Then
                     ButtonClose.PerformClick()
+                    Return
                 End If
                 My.Settings("SelectIndex") = "0"
                 Application.Restart()
@@ -338,8 +362,12 @@ Public Class FormMain
                 ButtonClose.PerformClick()
                 Hide()
                 FormSetting.TopMost = True
+                ' The form is closed, so the load goes no further.
+                Return
             End If
             ButtonSetting.PerformClick()
+            ' With no folder there is nothing to cache ahead.
+            PreCache = False
         ElseIf Directory.Exists(FolderPath) Then
             TextBoxFolderPath.Text = FolderPath
 
@@ -442,7 +470,6 @@ Public Class FormMain
         ListView1.Columns.Add("更新日時", 130, HorizontalAlignment.Left)
         ListView1.GridLines = True '罫線を入れる
         ListView1.EndUpdate()
-        AddHandler ListView1.ColumnClick, AddressOf ListView1_ColumnClick
         If CheckBoxAutoColumnWidth.Checked Then
             For Each lvc As ColumnHeader In ListView1.Columns
                 lvc.Width = -2
@@ -496,9 +523,9 @@ Public Class FormMain
                 If RadioButtonArray(i).Equals(sender) Then
                     'color handling
                     RadioButtonArray(i).BackColor = Color.Cyan
-                    ' Clear also drops the columns. A different folder restarts the process, which
-                    ' rebuilds them.
-                    ListView1.Clear()
+                    ' Only the rows go: the columns stay for the same folder, and a different folder
+                    ' restarts the process.
+                    ListView1.Items.Clear()
                     If RadioButtonArray(i).Checked Then
                         RadioButtonFolderUpdate(CallModule & "," & FuncCurrentLineNumberGet(540), i.ToString)
                     End If
@@ -582,7 +609,7 @@ Public Class FormMain
             Ext = Microsoft.VisualBasic.Right(Tmp_File, Len(Tmp_File) - InStrRev(Tmp_File, "."))
         End If
 
-        Dim BackupPathFile As String = "" 'バックアップパスファイル
+        Dim BackupPathFile As String = Tmp_Path 'バックアップパスファイル
         ' パスの存在を確認する
         If Directory.Exists(Tmp_Path) = False Then
             System.Windows.Forms.MessageBox.Show("指定されたパスが見つかりません。 " & vbCrLf & vbCrLf & _
@@ -630,6 +657,7 @@ Public Class FormMain
     ''' </summary>
     Private Sub TextBoxKensakuMoji_TextChanged(sender As Object, e As EventArgs) Handles TextBoxKensakuMoji.TextChanged
         Dim CallModule As String = ThisFormName & "." & System.Reflection.MethodInfo.GetCurrentMethod.Name
+        If DataCacheBuildingFlag Then Return
         LabelProcessTime.Text = ""
         LabelSearchCount.Text = ""
         LabelSearchCount.Visible = True
@@ -677,7 +705,9 @@ Public Class FormMain
         ModuleLogDebugNumberOut.LogDebugNumberOut(CallModuleName, 0, "==========================================================================================================================")
         For Each f In CheckFile
             ' DoEvents keeps the form painting and responsive while the folder is enumerated.
+            DataCacheBuildingFlag = True
             System.Windows.Forms.Application.DoEvents() ' LogDebugNumberOut が遅い為、時間ストップコマンド呼び出し
+            DataCacheBuildingFlag = False
             ' The path is the text before the last separator and the name is the text after it.
             ' For example, "C:\a\b.txt" gives "C:\a" and "b.txt".
             CachePathNameArray(CacheArrayCount) = Microsoft.VisualBasic.Left(f, InStrRev(f, IO.Path.DirectorySeparatorChar) - 1)
@@ -694,7 +724,7 @@ Public Class FormMain
             Dim lvi As String() = {CachePathNameArray(sikiichi), CacheFileNameArray(sikiichi), CacheDateTimeArray(sikiichi)}
             ListView1.Items.Add(New ListViewItem(lvi))
             ' The designer gives ListView1 a bold font, so every row is reset to regular here.
-            ListView1.Items(sikiichi).Font = New Font(ListView1.Items(sikiichi).Font, FontStyle.Regular)
+            ListView1.Items(sikiichi).Font = ListViewRowFont
         Next
         ModuleLogDebugNumberOut.LogDebugNumberOut(CallModuleName, 0, "==========================================================================================================================")
         ModuleLogDebugNumberOut.LogDebugNumberOut(CallModuleName, 0, "Line 781 , " & FuncCurrentLineNumberGet(781))
@@ -795,6 +825,19 @@ Public Class FormMain
                 StrConvJogaiData = StrConv(JogaiData, VbStrConv.Uppercase)
             End If
         End If
+        ' The characters that the names lose below are dropped from both texts as well.
+        If IgnoreHyphen Then
+            For Each Kigou As String In {"-", "－", "ｰ", "ー", "_", "＿"}
+                StrConvSearchData = StrConvSearchData.Replace(Kigou, "")
+                StrConvJogaiData = StrConvJogaiData.Replace(Kigou, "")
+            Next
+        End If
+        If IgnoreSpaces Then
+            For Each Kigou As String In {" ", "　"}
+                StrConvSearchData = StrConvSearchData.Replace(Kigou, "")
+                StrConvJogaiData = StrConvJogaiData.Replace(Kigou, "")
+            Next
+        End If
         '
         If DataCacheCompleteFlag = False Then CacheDataSakusei(CallModuleName)
 
@@ -839,8 +882,8 @@ Public Class FormMain
                 Dim KigouHanNokori1 As Integer = 0
                 ' Each pass cuts out the first hit. For example, "a-b-c" at position 2 becomes "a"
                 ' & "b-c" = "ab-c", then at position 3 becomes "ab" & "c" = "abc". Hyphens,
-                ' long-vowel marks and underscores in both widths are removed only from the cached
-                ' name, not from the typed search text.
+                ' long-vowel marks and underscores in both widths are removed from the cached name
+                ' here, as from the typed texts above.
                 Do Until InStr(StrConvGetSearchData, "-") = 0
                     GaitouMigiIchi = InStr(StrConvGetSearchData, "-")
                     StrConvGetSearchData = Microsoft.VisualBasic.Left(StrConvGetSearchData, GaitouMigiIchi - 1) & Microsoft.VisualBasic.Right(StrConvGetSearchData, Len(StrConvGetSearchData) - GaitouMigiIchi)
@@ -891,7 +934,7 @@ Public Class FormMain
             End If
             ModuleLogDebugNumberOut.LogDebugNumberOut(CallModuleName, 0, "Line 988 , " & FuncCurrentLineNumberGet(988) & "  FullUnderbar  StrConvGetSearchData ='" & StrConvGetSearchData & "'")
 
-            ' Half-width and full-width spaces are both removed, and only from the cached name.
+            ' Half-width and full-width spaces are both removed, as from the typed texts above.
             If IgnoreSpaces Then
                 Dim KigouHanNokori4 As Integer = 0
                 Do Until InStr(StrConvGetSearchData, " ") = 0
@@ -924,7 +967,7 @@ Public Class FormMain
                 ListView1.Items.Add(New ListViewItem(lvi))
                 ' The designer's bold ListView font is overridden so that result rows draw
                 ' regular.
-                ListView1.Items(sikiichi).Font = New Font(ListView1.Items(sikiichi).Font, FontStyle.Regular)
+                ListView1.Items(sikiichi).Font = ListViewRowFont
                 AllListViewLines = AllListViewLines + 1
                 ' Shows the entries still left to scan. For example, with CacheArrayMax 500 at
                 ' index 120 it shows 380. The label is hidden again once the loop ends.
@@ -1196,7 +1239,7 @@ Public Class FormMain
         Else
             CheckBoxFormMainTopMost.Text = "最前面 無効"
         End If
-        If FormMainReadyFlag Then FileSearch(CallModule & "," & FuncCurrentLineNumberGet(1381), TextBoxKensakuMoji.Text, TextBoxJogaiMoji.Text)
+        If FormMainReadyFlag Then TopMost = FormMainTopMost
     End Sub
 
     ''' <summary>

@@ -71,11 +71,11 @@ Module FunctionEnvironmentVariableChange
                     ErrorCount += 1
                     DialogMessage = _
                           "        Function = " & FunctionName & vbCrLf & _
-                         "Source code line = 103 , " & FuncCurrentLineNumberGet(99) & vbCrLf & _
+                         "Source code line = 103 , " & FuncCurrentLineNumberGet() & vbCrLf & _
                           "      CallModule = " & CallModule & vbCrLf & _
                           "OriginalPathName = '" & OriginalPathName & "'" & vbCrLf & _
                           "        ItemName = '" & ItemName & "'" & vbCrLf & _
-                          "       CallCount = " & CallCount.ToString & CallCount + 1 & vbCrLf & _
+                          "       CallCount = " & CallCount.ToString & vbCrLf & _
                           "      ErrorCount = " & ErrorCount.ToString & vbCrLf & vbCrLf & _
                           "環境変数の展開に失敗しました。" & vbCrLf & vbCrLf & _
                           "項目名  " & ItemName & vbCrLf
@@ -127,11 +127,11 @@ Module FunctionEnvironmentVariableChange
                 ErrorCount += 1
                 DialogMessage = _
                       "        Function = " & FunctionName & vbCrLf & _
-                     "Source code line = 160 , " & FuncCurrentLineNumberGet(155) & vbCrLf & _
+                     "Source code line = 160 , " & FuncCurrentLineNumberGet() & vbCrLf & _
                       "      CallModule = " & CallModule & vbCrLf & _
                       "OriginalPathName = '" & OriginalPathName & "'" & vbCrLf & _
                       "        ItemName = '" & ItemName & "'" & vbCrLf & _
-                      "       CallCount = " & CallCount.ToString & CallCount + 1 & vbCrLf & _
+                      "       CallCount = " & CallCount.ToString & vbCrLf & _
                       "      ErrorCount = " & ErrorCount.ToString & vbCrLf & vbCrLf & _
                       "環境変数の展開に失敗しました。" & vbCrLf & vbCrLf & _
                       "項目名  " & ItemName & vbCrLf & vbCrLf
@@ -179,11 +179,11 @@ Module FunctionEnvironmentVariableChange
                 ErrorCount += 1
                 DialogMessage = _
                       "        Function = " & FunctionName & vbCrLf & _
-                     "Source code line = 214 , " & FuncCurrentLineNumberGet(208) & vbCrLf & _
+                     "Source code line = 214 , " & FuncCurrentLineNumberGet() & vbCrLf & _
                       "      CallModule = " & CallModule & vbCrLf & _
                       "OriginalPathName = '" & OriginalPathName & "'" & vbCrLf & _
                       "        ItemName = '" & ItemName & "'" & vbCrLf & _
-                      "       CallCount = " & CallCount.ToString & CallCount + 1 & vbCrLf & _
+                      "       CallCount = " & CallCount.ToString & vbCrLf & _
                       "      ErrorCount = " & ErrorCount.ToString & vbCrLf & vbCrLf & _
                       "環境変数の展開に失敗しました。" & vbCrLf & vbCrLf & _
                       "項目名  " & ItemName & vbCrLf

@@ -84,8 +84,8 @@ Module FunctionFolderResolution
         Dim SearchLevel As Integer = 0
 
         ' For a UNC path, searching from position 3 skips the leading "\\". So "\\srv\share\f.txt"
-        ' gives the first line "\\srv" and leaves "\share\f.txt".
-        If Left(PathFolder, 2) = "\\" Then
+        ' gives the first line "\\srv" and leaves "\share\f.txt". A bare "\\srv" is left whole below.
+        If Left(PathFolder, 2) = "\\" And InStr(3, PathFolder, "\") <> 0 Then
             ' フォルダーを切り分ける　戻り値　検索ペイン上部表示ヘッダー部分
             ' 省略形として　最初の処理　表示開始　＋　第１階層名　＋　第２階層名
             '
@@ -107,9 +107,8 @@ Module FunctionFolderResolution
             ' HeadTitle + PathFolder（3)(2 * Tab文字数) + PathFolder（2)
             '          HeadTitle + TargetPathName(3 * Tab文字数  + FileName)
 
-            StringTypok = HeadTitle + PathFolder & vbCrLf
-            ' Nothing is left, so the return adds only an indent of trailing spaces.
-            PathFolder = ""
+            ' There is no folder to split off, so the path is the one line.
+            Return HeadTitle + PathFolder
         Else
             ' フォルダーを切り分ける　戻り値　検索ペイン上部表示ヘッダー部分
             ' 省略形として　最初の処理　表示開始　＋　第１階層名　＋　第２階層名

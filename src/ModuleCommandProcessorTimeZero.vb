@@ -26,11 +26,10 @@ Module ModuleCommandProcessorTimeZero
 
                 Try ' ※ CurrentDirectory にはアクセスできない
                     If UCase(ProcessName) = UCase(PreviousProcess.ProcessName) Then
-                        ' Right(..., 10) keeps only the seconds and fraction, so
-                        ' "00:01:05.1234567" gives 5.1234567 and minutes and hours are dropped.
-                        CurrentProcessingTime = Val(Right(PreviousProcess.PrivilegedProcessorTime.ToString, 10))
+                        ' The whole time in seconds, so "00:01:05.1234567" gives 65.1234567.
+                        CurrentProcessingTime = PreviousProcess.PrivilegedProcessorTime.TotalSeconds
                         ' The first sample is measured against zero, so it counts the whole
-                        ' seconds value.
+                        ' time so far.
                         ProcessingTime = CurrentProcessingTime - UntilPrevProcessingTime
 
                         ' A busy sample restarts the countdown from JudgmentCount.
@@ -61,10 +60,14 @@ Module ModuleCommandProcessorTimeZero
                 Catch Ex As Exception
                     MessageBox.Show("プロセス情報の取得に失敗しました。" & vbCrLf & vbCrLf & _
                                 "    ", DialogTitle, MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
+                    ' The time cannot be read, so the wait ends after this one message.
+                    EndFlag = True
 
                     ' DoEvents keeps the form responding while this loop holds the UI thread.
                     Application.DoEvents()
                     Thread.Sleep(2000)
+                Finally
+                    PreviousProcess.Dispose()
                 End Try
             Next
             Application.DoEvents()

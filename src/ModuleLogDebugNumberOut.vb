@@ -12,8 +12,7 @@ Module ModuleLogDebugNumberOut
     Private LogDebugNumberOutReadyFlag As Boolean = False
 
     ''' <summary>
-    ''' This is fixed when the module is first used, so the weekday is not refreshed after midnight
-    ''' while the dates beside it are.
+    ''' Taken again at each write, so that it stays the day of the date beside it.
     ''' </summary>
     Private DayOfWeek As String = Now().ToString("ddd",
         CultureInfo.CreateSpecificCulture("en-US"))
@@ -59,6 +58,7 @@ Module ModuleLogDebugNumberOut
         If DebugOutFlag(DebugNumber) = True Then
 
             Dim LogOutWriter_DebugOut As StreamWriter
+            DayOfWeek = Now().ToString("ddd", CultureInfo.CreateSpecificCulture("en-US"))
 
             ' The name is fixed at the channel's first write, so later writes in this run append
             ' to the same file.

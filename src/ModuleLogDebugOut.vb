@@ -5,8 +5,7 @@ Module ModuleLogDebugOut
     Private DebugOutFileName As Object = ""
     Private HeaderOutFlag As Boolean = False
     ''' <summary>
-    ''' This is fixed once, when the module is first used, so a run that passes midnight keeps the
-    ''' starting day's name.
+    ''' Taken again at each logged call, so that it stays the day of the date beside it.
     ''' </summary>
     Private DayOfWeek As String = Now.ToString("ddd", System.Globalization.CultureInfo.CreateSpecificCulture("en-US"))
 
@@ -23,6 +22,7 @@ Module ModuleLogDebugOut
 
         If LogDebugOutFlag Then
             ' ログを取る場合のみ実行
+            DayOfWeek = Now.ToString("ddd", System.Globalization.CultureInfo.CreateSpecificCulture("en-US"))
             '
             ' ファイル名がブランクの場合にファイル名を生成
             If DebugOutFileName = "" Then

@@ -8,7 +8,7 @@ Module ModuleLogDumpOut
     Const AppendFlag As Boolean = True
     Const OverWriteFlag As Boolean = False
     ''' <summary>
-    ''' The day name is fixed at first use, so it does not change during the run.
+    ''' Taken again at each logged call, so that it stays the day of the date beside it.
     ''' </summary>
     Dim DayOfWeek As String = Now.ToString("ddd", System.Globalization.CultureInfo.CreateSpecificCulture("en-US"))
 
@@ -21,6 +21,7 @@ Module ModuleLogDumpOut
         If LogDumpOutFlag Then
             '
             ' ログを取る場合のみ実行
+            DayOfWeek = Now.ToString("ddd", System.Globalization.CultureInfo.CreateSpecificCulture("en-US"))
 
             ' ファイル名がブランクの場合にファイル名を生成
             If LogDumpOutPathName = "" Or LogDumpOutFileName = "" Then

@@ -47,13 +47,18 @@ Module ModuleLogErrorOut
             LogErrorOutWriter.Close()
 
         Catch ex As System.Exception
-            DialogMessage = DialogTitle & vbNewLine &
+            ' A message of its own, so that the caller's DialogMessage is whole again after a retry.
+            Dim ErrorMessage As String = DialogTitle & vbNewLine &
             vbNewLine &
             "エラー出力中 に エラーが発生しました。" & vbNewLine &
             vbNewLine &
             " ■ ModuleName = " & ModuleName & " LineNumber = 68 , " & FunctionCurrentLineNumberGet.FuncCurrentLineNumberGet(68) & vbNewLine &
             ex.Message
-            DialogAnswer = MsgBox(DialogMessage, MsgBoxStyle.RetryCancel)
+            DialogAnswer = MsgBox(ErrorMessage, MsgBoxStyle.RetryCancel)
+            If DialogAnswer = MsgBoxResult.Retry Then
+                LogErrorOut(CallModule, LogErrorOutData)
+                Return
+            End If
             End
 
         End Try

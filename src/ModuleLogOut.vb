@@ -17,6 +17,7 @@ Module ModuleLogOut
 
         ' Nothing is written unless /LogOut was given.
         If LogOutFlag = True Then
+            DayOfWeek = Now().ToString("ddd", CultureInfo.CreateSpecificCulture("en-US"))
 
             ' The name is fixed at the first write, so one run appends to one file, which is
             ' opened and closed on each call.

@@ -38,4 +38,50 @@ Public Class FormSettingTests
                         Function(Log) File.ReadAllText(Log).Contains("only-in-other.txt"))
     End Sub
 
+    <Fact>
+    Public Sub ChoosingTheSelectedFolderAgainKeepsTheListColumns()
+        Using Form As New FormMain()
+            Dim Buttons() As RadioButton = {Form.RadioButton0, Form.RadioButton1, Form.RadioButton2, Form.RadioButton3, Form.RadioButton4,
+                                            Form.RadioButton5, Form.RadioButton6, Form.RadioButton7, Form.RadioButton8, Form.RadioButton9}
+            SetField(Form, "RadioButtonArray", Buttons)
+            SetField(Form, "FormMainReadyFlag", True)
+            For Each Name As String In {"パス名", "ファイル名", "更新日時"}
+                Form.ListView1.Columns.Add(Name)
+            Next
+            Dim Selected As RadioButton = Buttons(CInt(Global.AsFileSearch.My.MySettings.Default.SelectIndex))
+            Selected.Checked = True
+
+            Form.RadioButtonUpdate_Click(Selected, EventArgs.Empty)
+            Assert.Equal(3, Form.ListView1.Columns.Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub WithNoFolderCancelEndsTheProgramAndOkOpensTheScreen()
+        Dim Home As String = NewHome()
+        RunAndClose(Home)
+        SetSavedSetting(Home, "FolderPath0", "")
+
+        Dim Program As Process = StartProgram(Home)
+        ClickButton("Cancel")
+        Assert.True(Program.WaitForExit(30000), "the program did not end")
+        Assert.Equal(0, Program.ExitCode)
+
+        Program = StartProgram(Home)
+        ClickButton("OK")
+        WaitForWindow(WindowTitle)
+        Assert.NotEqual(IntPtr.Zero, FindProgramWindow("設定"))
+        Assert.False(Program.HasExited, "the program ended")
+        CloseProgram(Program, WindowTitle)
+    End Sub
+
+    Private Sub ClickButton(ByVal Caption As String)
+        Dim Button As IntPtr = IntPtr.Zero
+        Assert.True(WaitUntil(Function()
+                                  Button = FindProgramWindow(Caption)
+                                  Return Button <> IntPtr.Zero
+                              End Function, 60), "no button '" & Caption & "'")
+        Process.Start("xdotool", "mousemove --window " & Button.ToInt64() & " 5 5 click 1").WaitForExit()
+    End Sub
+
 End Class
