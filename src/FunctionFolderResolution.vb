@@ -80,7 +80,7 @@ Module FunctionFolderResolution
 
         ' 引数に "\" があったら本文開始
         Dim PathFolder As String = TargetPathName
-        Dim StringTypok As String    ' 生成文字列
+        Dim GeneratedString As String    ' 生成文字列
         Dim SearchLevel As Integer = 0
 
         ' For a UNC path, searching from position 3 skips the leading "\\". So "\\srv\share\f.txt"
@@ -97,7 +97,7 @@ Module FunctionFolderResolution
             ' HeadTitle + PathFolder（2) (1 * Tab文字数 + "\")
             ' HeadTitle + PathFolder（3) (2 * Tab文字数 + Filename)
             '
-            StringTypok = HeadTitle + _
+            GeneratedString = HeadTitle + _
                           Left(PathFolder, InStr(3, PathFolder, "\") - 1) & vbCrLf
             PathFolder = Right(PathFolder, Len(PathFolder) - InStr(3, PathFolder, "\") + 1)
         ElseIf InStr(4, PathFolder, "\") = 0 Then
@@ -121,7 +121,7 @@ Module FunctionFolderResolution
             ' HeadTitle + PathFolder（2) (1 * Tab文字数 + "\")
             ' HeadTitle + PathFolder（3) (2 * Tab文字数 + Filename)
             '
-            StringTypok = HeadTitle + _
+            GeneratedString = HeadTitle + _
                           Left(PathFolder, InStr(4, PathFolder, "\") - 1) & vbCrLf
             ' Searching from position 4 keeps the drive root with the first folder. "C:\a\b.txt"
             ' gives "C:\a" and leaves "\b.txt".
@@ -135,7 +135,7 @@ Module FunctionFolderResolution
             SearchLevel += 1
             ' Searching from 2 skips the remainder's own leading backslash. Each folder keeps its
             ' "\" and sits SearchLevel * TabSpace + HeadSpace spaces in.
-            StringTypok += Space(SearchLevel * TabSpace + HeadSpace) + Left(PathFolder, InStr(2, PathFolder, "\") - 1) & vbCrLf
+            GeneratedString += Space(SearchLevel * TabSpace + HeadSpace) + Left(PathFolder, InStr(2, PathFolder, "\") - 1) & vbCrLf
 
             ' 生成文字列 += \から次の \までの切り出し+vbCRLF
             ' PathFolder = \から後ろの残り
@@ -144,7 +144,7 @@ Module FunctionFolderResolution
 
         ' The last part goes one level deeper. With HeadSpace 2 and TabSpace 2, "C:\a\b.txt"
         ' becomes "C:\a", a line break, then four spaces and "\b.txt".
-        Return StringTypok + Space((SearchLevel + 1) * TabSpace + HeadSpace) + PathFolder
+        Return GeneratedString + Space((SearchLevel + 1) * TabSpace + HeadSpace) + PathFolder
 
     End Function
 
