@@ -101,9 +101,9 @@ Module FunctionEnvironmentVariableChange
                     Else
                         ' Yes keeps showing dialogs, No turns them off for the rest of the run,
                         ' and Cancel ends the application at once through End.
-                        DialogAnswer = CInt(MsgBox(DialogMessage, MsgBoxStyle.YesNoCancel _
+                        DialogAnswer = MsgBox(DialogMessage, MsgBoxStyle.YesNoCancel _
                                                             Or MsgBoxStyle.Exclamation, _
-                                                               DialogTitle))
+                                                               DialogTitle)
                         Select Case DialogAnswer
                             Case MsgBoxResult.Yes
                             Case MsgBoxResult.No
@@ -152,9 +152,9 @@ Module FunctionEnvironmentVariableChange
 
                 If ErrorsContinueFlag Then
                 Else
-                    DialogAnswer = CInt(MsgBox(DialogMessage, MsgBoxStyle.YesNoCancel _
+                    DialogAnswer = MsgBox(DialogMessage, MsgBoxStyle.YesNoCancel _
                                                         Or MsgBoxStyle.Exclamation, _
-                                                           DialogTitle))
+                                                           DialogTitle)
                     Select Case DialogAnswer
                         Case MsgBoxResult.Yes
                         Case MsgBoxResult.No
@@ -204,9 +204,9 @@ Module FunctionEnvironmentVariableChange
 
                 If ErrorsContinueFlag Then
                 Else
-                    DialogAnswer = CInt(MsgBox(DialogMessage, MsgBoxStyle.YesNoCancel _
+                    DialogAnswer = MsgBox(DialogMessage, MsgBoxStyle.YesNoCancel _
                                                         Or MsgBoxStyle.Exclamation, _
-                                                           DialogTitle))
+                                                           DialogTitle)
                     Select Case DialogAnswer
                         Case MsgBoxResult.Yes
                         Case MsgBoxResult.No

@@ -61,9 +61,9 @@ Module FunctionFolderResolution
             DialogMessage = "FuncFolderResolution が引数無しで呼び出されました。" & vbCrLf & vbCrLf & _
                             "呼び出し元モジュール名" & vbCrLf & CallModule & vbCrLf & vbCrLf & _
                             "無視して継続します。"
-            DialogAnswer = CInt(MsgBox(DialogMessage, MsgBoxStyle.Exclamation _
+            DialogAnswer = MsgBox(DialogMessage, MsgBoxStyle.Exclamation _
                                                                           Or MsgBoxStyle.YesNo,
-                                                              DialogTitle))
+                                                              DialogTitle)
             If DialogAnswer = MsgBoxResult.Yes Then
                 Return ""
             Else

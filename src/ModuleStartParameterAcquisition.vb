@@ -45,10 +45,10 @@ Module ModuleStartParameterAcquisition
                 Select Case UCase(StartParameter)
 
                     Case "/F", "/FPR", UCase("/FormPositionReset")
-                        My.Settings.Item("FormMain_Left") = CInt(300)
-                        My.Settings.Item("FormMain_Top") = CInt(300)
-                        My.Settings.Item("FormSetting_Left") = CInt(300)
-                        My.Settings.Item("FormSetting_Top") = CInt(300)
+                        My.Settings.Item("FormMain_Left") = 300
+                        My.Settings.Item("FormMain_Top") = 300
+                        My.Settings.Item("FormSetting_Left") = 300
+                        My.Settings.Item("FormSetting_Top") = 300
 
                     ' End stops the process here, so later arguments are never read.
                     Case "/?", "/H", UCase("/Help")
