@@ -769,7 +769,6 @@ Public Class FormMain
         TextBoxKensakuMoji.BackColor = System.Drawing.Color.Yellow
         Dim AllListViewLines As Integer = 0
         Dim sikiichi As Integer = -1
-        AllListViewLines = 0
         LabelProcessTime.Visible = True
         LabelProcessTime.Text = ""
 

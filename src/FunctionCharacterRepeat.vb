@@ -15,9 +15,7 @@ Module FunctionCharacterRepeat
 
         ' Only the first character of RepeatCharacter is used, so ("=-", 3) gives "===". A count
         ' of zero gives an empty string and a negative count throws.
-        Dim StringDownarrow As New String(CChar(RepeatCharacter), RepeatCount)
-
-        FuncCharacterRepeat = StringDownarrow
+        FuncCharacterRepeat = New String(CChar(RepeatCharacter), RepeatCount)
 
     End Function
 

@@ -20,7 +20,6 @@ Module ModuleLogErrorOut
         ' The name is fixed on the first error and includes this method's name and the computer
         ' and user names, so later errors in this run append to one file.
         If LogErrorOutFileName = "" Then
-            LogErrorOutPathName = LogErrorOutPathName
             LogErrorOutFileName = DialogTitlePrefix & ProgramTitle &
                 " " & ModuleName &
                 " " & ComputerName & " " & UserName &
